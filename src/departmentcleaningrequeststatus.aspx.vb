@@ -49,12 +49,11 @@ Partial Class HK_DepartmentCleaningRequestStatus
     Private Sub FillDrid()
 
         Dim ds As DataSet
-        Dim Fun As New ClassDbFunctions
         Dim RetStat As String
         _Sql = ""
 
         _Sql = "Select A.DP_CODE, A.DPC_DESC from DEPARTMENT A where A.DPC_STATUS='Y' "
-        ds = Fun.DatasetFill("DEPARTMENT", _Sql, RetStat)
+        ds = DatasetFill("DEPARTMENT", _Sql, RetStat)
 
         GrdReportDepartment.DataSource = ds
         GrdReportDepartment.DataBind()

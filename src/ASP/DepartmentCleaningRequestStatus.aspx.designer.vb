@@ -10,6 +10,7 @@ Namespace ASP
     <CompilerGlobalScope()>
     Public Class hk_departmentcleaningrequeststatus_aspx
         Inherits Global.HK_DepartmentCleaningRequestStatus
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
