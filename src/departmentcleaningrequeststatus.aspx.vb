@@ -141,7 +141,7 @@ Partial Class HK_DepartmentCleaningRequestStatus
             Roo = "Rom"
         End If
 
-        Response.Redirect("ReportView.aspx?" + "fdate=" + Frdate + "&" + "Tdate=" + Todate + "&" + "Filter=" + _filter + "&" + "FrmPage=1" + "&" + "Employee=" + Session("UserName") + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "")
+        Response.Redirect("ReportView.aspx?" + "fdate=" + Server.UrlEncode(Frdate) + "&" + "Tdate=" + Server.UrlEncode(Todate) + "&" + "Filter=" + Server.UrlEncode(_filter) + "&" + "FrmPage=1" + "&" + "Employee=" + Server.UrlEncode(Session("UserName")) + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "")
         Roo = ""
         loc = ""
 
@@ -203,7 +203,7 @@ Partial Class HK_DepartmentCleaningRequestStatus
             Employess = hidEmpCode.Value.Trim
         End If
 
-        Response.Redirect("ReportView.aspx?" + "fdate=" + Frdate + "&" + "Tdate=" + Todate + "&" + "Filter=" + cleanstatus + "&" + "FrmPage=2" + "&" + "Employee=" + Session("UserName") + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "&Emplo=" + Employess + "")
+        Response.Redirect("ReportView.aspx?" + "fdate=" + Server.UrlEncode(Frdate) + "&" + "Tdate=" + Server.UrlEncode(Todate) + "&" + "Filter=" + Server.UrlEncode(cleanstatus) + "&" + "FrmPage=2" + "&" + "Employee=" + Server.UrlEncode(Session("UserName")) + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "&Emplo=" + Server.UrlEncode(Employess) + "")
         Roo = ""
         loc = ""
 

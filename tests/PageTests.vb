@@ -23,7 +23,7 @@ Public Class PageTests
     End Sub
 
     Public Sub New()
-        Db("INSERT INTO DEPARTMENT VALUES ('ZT1', 'Test Laundry', 'Y'), ('ZT2', 'Test Closed Wing', 'N'), ('ZT3', 'Test Kitchen', 'Y') ON CONFLICT DO NOTHING")
+        Db("INSERT INTO DEPARTMENT VALUES ('ZT1', 'Test Laundry', 'Y'), ('ZT2', 'Test Closed Wing', 'N'), ('ZT3', 'Test Kitchen', 'Y'), ('ZT&', 'Test Food & Beverage', 'Y') ON CONFLICT DO NOTHING")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -62,7 +62,7 @@ Public Class PageTests
 
     Private Shared Function RedirectOf(ByVal Response As HttpResponseMessage) As String
         Assert.Equal(HttpStatusCode.Found, Response.StatusCode)
-        Return Uri.UnescapeDataString(Response.Headers.Location.OriginalString)
+        Return Uri.UnescapeDataString(Response.Headers.Location.OriginalString.Replace("+", " "))
     End Function
 
     Private Shared Function CheckBoxName(ByVal Form As String, ByVal Code As String) As String
@@ -96,6 +96,11 @@ Public Class PageTests
         Fields = New Dictionary(Of String, String) From {{"txtFromDate", " "}, {"txtToDate", ""}, {"btnReport", "Preview"}}
         Assert.EndsWith("ReportView.aspx?fdate=&Tdate=&Filter=&FrmPage=1&Employee=&Departmant=House Keeping&Loca=&Rom=",
                         RedirectOf(PostBack("1", Form, Fields)))
+
+        ' A code with "&" reaches ReportView whole, as one parameter.
+        Fields = New Dictionary(Of String, String) From {{CheckBoxName(Form, "ZT&amp;"), "on"}, {"btnReport", "Preview"}}
+        Dim Location = PostBack("1", Form, Fields).Headers.Location.OriginalString
+        Assert.Equal(" AND A.DP_CODE in('ZT&')", Web.HttpUtility.ParseQueryString(Location.Substring(Location.IndexOf("?"c) + 1))("Filter"))
     End Sub
 
     <Fact>
