@@ -177,7 +177,7 @@ Partial Class HK_DepartmentCleaningRequestStatus
             clstatus = clstatus & "C','"
         End If
 
-        clstatus = clstatus.Trim.TrimEnd(","c)
+        clstatus = clstatus.Trim.TrimEnd(","c, "'"c)
 
         If clstatus.Trim.Length > 0 Then
             cleanstatus = cleanstatus & "AND A.CL_STATUS IN('" & clstatus & "')"

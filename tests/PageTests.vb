@@ -117,12 +117,12 @@ Public Class PageTests
         Dim Fields As New Dictionary(Of String, String) From {
             {"ChkClReq", "on"}, {"ChkClCleand", "on"}, {"chkClAnalysisLoc", "on"}, {"txtEmp", "Anna"}, {"hidEmpCode", "E042"},
             {"txtClAnalysisFrms", "01/11/2026"}, {"txtClAnalysisTo", "15/12/2026"}, {"btnPreviewClAnalysis", "Preview"}}
-        Assert.EndsWith("ReportView.aspx?fdate=01/11/2026&Tdate=15/12/2026&Filter=AND A.CL_STATUS IN('R','C','')&FrmPage=2&Employee=&Departmant=House Keeping&Loca=loc&Rom=&Emplo=E042",
+        Assert.EndsWith("ReportView.aspx?fdate=01/11/2026&Tdate=15/12/2026&Filter=AND A.CL_STATUS IN('R','C')&FrmPage=2&Employee=&Departmant=House Keeping&Loca=loc&Rom=&Emplo=E042",
                         RedirectOf(PostBack("2", Form, Fields)))
 
         Fields = New Dictionary(Of String, String) From {
             {"ChkClOnCl", "on"}, {"ChkClNotRe", "on"}, {"txtEmp", ""}, {"hidEmpCode", "E042"}, {"btnPreviewClAnalysis", "Preview"}}
-        Assert.EndsWith("&Filter=AND A.CL_STATUS IN('O','N','')&FrmPage=2&Employee=&Departmant=House Keeping&Loca=&Rom=&Emplo=",
+        Assert.EndsWith("&Filter=AND A.CL_STATUS IN('O','N')&FrmPage=2&Employee=&Departmant=House Keeping&Loca=&Rom=&Emplo=",
                         RedirectOf(PostBack("2", Form, Fields)))
     End Sub
 
