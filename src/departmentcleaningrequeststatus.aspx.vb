@@ -35,7 +35,7 @@ Partial Class HK_DepartmentCleaningRequestStatus
 
             If Request.QueryString("RepNo") = "1" Then
                 PanDepReq.Visible = True
-                FillDrid()
+                FillGrid()
 
             ElseIf Request.QueryString("RepNo") = "2" Then
                 PanDepReq.Visible = False
@@ -46,7 +46,7 @@ Partial Class HK_DepartmentCleaningRequestStatus
     End Sub
 
 
-    Private Sub FillDrid()
+    Private Sub FillGrid()
 
         Dim ds As DataSet
         Dim RetStat As String
@@ -155,11 +155,11 @@ Partial Class HK_DepartmentCleaningRequestStatus
         Dim cleanstatus As String = ""
 
         Dim clstatus As String = ""
-        Dim Employess As String = ""
+        Dim EmpCode As String = ""
 
         _filter = ""
         clstatus = ""
-        Employess = ""
+        EmpCode = ""
 
         If ChkClReq.Checked = True Then
             clstatus = clstatus & "R','"
@@ -200,10 +200,10 @@ Partial Class HK_DepartmentCleaningRequestStatus
         End If
 
         If txtEmp.Value.Trim.Length > 0 Then
-            Employess = hidEmpCode.Value.Trim
+            EmpCode = hidEmpCode.Value.Trim
         End If
 
-        Response.Redirect("ReportView.aspx?" + "fdate=" + Server.UrlEncode(Frdate) + "&" + "Tdate=" + Server.UrlEncode(Todate) + "&" + "Filter=" + Server.UrlEncode(cleanstatus) + "&" + "FrmPage=2" + "&" + "Employee=" + Server.UrlEncode(Session("UserName")) + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "&Emplo=" + Server.UrlEncode(Employess) + "")
+        Response.Redirect("ReportView.aspx?" + "fdate=" + Server.UrlEncode(Frdate) + "&" + "Tdate=" + Server.UrlEncode(Todate) + "&" + "Filter=" + Server.UrlEncode(cleanstatus) + "&" + "FrmPage=2" + "&" + "Employee=" + Server.UrlEncode(Session("UserName")) + "&Departmant=House Keeping&Loca=" + loc + "&Rom=" + Roo + "&Emplo=" + Server.UrlEncode(EmpCode) + "")
         Roo = ""
         loc = ""
 
