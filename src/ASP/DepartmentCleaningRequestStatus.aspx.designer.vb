@@ -258,11 +258,11 @@ Namespace ASP
         Private Function __BuildControl__control24() As DataBoundLiteralControl
             Dim ctrl As New DataBoundLiteralControl(1, 1)
             ctrl.SetStaticString(0, vbCrLf & "                                                ")
-            AddHandler ctrl.DataBinding, AddressOf __DataBind__control24
+            AddHandler ctrl.DataBinding, AddressOf __DataBinding__control24
             Return ctrl
         End Function
 
-        Public Sub __DataBind__control24(ByVal sender As Object, ByVal e As EventArgs)
+        Public Sub __DataBinding__control24(ByVal sender As Object, ByVal e As EventArgs)
             Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
             Dim container As IDataItemContainer = CType(target.BindingContainer, IDataItemContainer)
             target.SetDataBoundString(0, Convert.ToString(Me.Eval("DPC_DESC"), CultureInfo.CurrentCulture))
